@@ -42,7 +42,7 @@ Public Class ctrAuxPecker
         Dim cb As IntPtr
         Try
             'Creates an instance of a Bitmap from the specified file.
-            img = New Bitmap(loc)
+            img = New Bitmap(IO.Path.GetFullPath(loc))
             'Gets a 100 x 100 thumbnail of the original image.
             thmb = img.GetThumbnailImage(100, 100, New Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback), cb)
             'Add thumbnail to image collection
@@ -97,7 +97,7 @@ Public Class ctrAuxPecker
             Dim selected As String = ListView1.FocusedItem.Text
             ' Opening the file as a bitmap makes an unreadable image fail before its name reaches
             ' TextBox1.
-            Dim im As New Bitmap(fn & "\" & selected)
+            Dim im As New Bitmap(IO.Path.GetFullPath(fn & "\" & selected))
             TextBox1.Text = selected
         Catch ex As Exception
             MsgBox("Error : " & ex.ToString)
@@ -111,7 +111,7 @@ Public Class ctrAuxPecker
             Dim rvt As String = TextBox1.Text
             Dim fn As String = SharedState.t() & "\" & fam
             cmd = fn & rvt
-            RhUtil.RhinoApp.RunScript("_-Import " & cmd & """" & " _Enter")
+            RhUtil.RhinoApp.RunScript("_-Import """ & cmd & """" & " _Enter")
             ' Items and images are cleared together so that list indices keep matching ImageColl1
             ' positions after the rebuild.
             ListView1.Items.Clear()
