@@ -52,10 +52,9 @@ Namespace RMA.Rhino
     ''' The host's command line: each script handed to it is written to standard output, one line each.
     ''' </summary>
     Public Class MRhinoApp
-        Public Function RunScript(ByVal script As String) As Boolean
+        Public Sub RunScript(ByVal script As String)
             Console.WriteLine(script)
-            Return True
-        End Function
+        End Sub
     End Class
 
 End Namespace
@@ -63,9 +62,9 @@ End Namespace
 Namespace RMA.UI
 
     Public Class MRhinoUiDockBar
-        Public ReadOnly Id As Guid
-        Public ReadOnly Caption As String
-        Public ReadOnly Control As Control
+        Friend ReadOnly Id As Guid
+        Friend ReadOnly Caption As String
+        Friend ReadOnly Control As Control
         Friend Window As Form
 
         Public Sub New(ByVal id As Guid, ByVal caption As String, ByVal control As Control)
@@ -81,11 +80,10 @@ Namespace RMA.UI
     Public Class MRhinoDockBarManager
         Private Shared ReadOnly bars As New Dictionary(Of Guid, MRhinoUiDockBar)
 
-        Public Shared Function CreateRhinoDockBar(ByVal plugIn As RMA.Rhino.MRhinoUtilityPlugIn, ByVal bar As MRhinoUiDockBar, ByVal show As Boolean) As Boolean
+        Public Shared Sub CreateRhinoDockBar(ByVal plugIn As RMA.Rhino.MRhinoUtilityPlugIn, ByVal bar As MRhinoUiDockBar, ByVal show As Boolean)
             bars(bar.Id) = bar
             If show Then ShowDockBar(bar.Id, True, False)
-            Return True
-        End Function
+        End Sub
 
         Public Shared Function ShowDockBar(ByVal id As Guid, ByVal show As Boolean, ByVal floating As Boolean) As Boolean
             Dim bar As MRhinoUiDockBar = Nothing
