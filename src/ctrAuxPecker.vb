@@ -49,6 +49,8 @@ Public Class ctrAuxPecker
             ImageColl1.Images.Add(thmb)
         Catch ex As Exception
             MsgBox("Error : " & ex.ToString)
+            'A blank thumbnail keeps the files after this one on their own images
+            ImageColl1.Images.Add(New Bitmap(100, 100))
         End Try
     End Sub
 
