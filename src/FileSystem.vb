@@ -53,9 +53,9 @@ Public Class FileSystem
             Next
             Return drives
         Catch ioe As IOException
-            GetLogicalDrives(0) = ioe.Message
+            Return New String() {ioe.Message}
         Catch sec As System.Security.SecurityException
-            GetLogicalDrives(0) = sec.Message
+            Return New String() {sec.Message}
         End Try
     End Function
 
