@@ -8,7 +8,7 @@ Friend Module SharedState
   ''' The root folder of the part library: the folder that holds the plug-in's own assembly, with no
   ''' trailing backslash.
   ''' </summary>
-  Public Function t() As String
+  Public Function LibraryRoot() As String
     Return IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location)
   End Function
 End Module

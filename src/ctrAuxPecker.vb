@@ -59,7 +59,7 @@ Public Class ctrAuxPecker
         Dim fname As String
         Try
             Dim rvt As String = TextBox3.Text
-            fname = SharedState.t() & "\" & rvt
+            fname = SharedState.LibraryRoot() & "\" & rvt
             Dim di As New IO.DirectoryInfo(fname)
             Dim aryFi As IO.FileInfo() = di.GetFiles("*.png")
             Dim fi As IO.FileInfo
@@ -95,7 +95,7 @@ Public Class ctrAuxPecker
         Dim fn As String
         Try
             Dim rvt As String = TextBox3.Text
-            fn = SharedState.t() & "\" & rvt
+            fn = SharedState.LibraryRoot() & "\" & rvt
             Dim selected As String = ListView1.FocusedItem.Text
             ' Opening the file as a bitmap makes an unreadable image fail before its name reaches
             ' TextBox1.
@@ -111,7 +111,7 @@ Public Class ctrAuxPecker
             Dim cmd As String = String.Empty
             Dim fam As String = TextBox3.Text
             Dim rvt As String = TextBox1.Text
-            Dim fn As String = SharedState.t() & "\" & fam
+            Dim fn As String = SharedState.LibraryRoot() & "\" & fam
             cmd = fn & rvt
             RhUtil.RhinoApp.RunScript("_-Import """ & cmd & """" & " _Enter")
             ' Items and images are cleared together so that list indices keep matching ImageColl1
@@ -138,7 +138,7 @@ Public Class ctrAuxPecker
     Private Sub PopulateTreeview()
         Try
             Dim filtersys As String = TextBox3.Text
-            Dim fn As String = SharedState.t() & "\" & filtersys
+            Dim fn As String = SharedState.LibraryRoot() & "\" & filtersys
             Me.TreeView1.Nodes.Clear()
             Dim x() As String = fs.GetDirectories(fn, "*.*")
             Dim tn As TreeNode
@@ -169,7 +169,7 @@ Public Class ctrAuxPecker
 
     Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
         ' TextBox3 holds the selected node's path ending in a backslash. For a node "Bolts" it
-        ' becomes "Bolts\", so a part "M6.png" resolves to SharedState.t() & "\Bolts\M6.png".
+        ' becomes "Bolts\", so a part "M6.png" resolves to SharedState.LibraryRoot() & "\Bolts\M6.png".
         TextBox3.Text = e.Node.FullPath & "\"
 
         ListView1.Items.Clear()
