@@ -18,10 +18,7 @@ Public NotInheritable Class AboutBox1
         System.Diagnostics.Process.Start("mailto:developer@mail.example")
     End Sub
 
-    ''' <summary>
-    ''' The Handles clause wires this to LinkLabel4, whatever the method name.
-    ''' </summary>
-    Private Sub LinkLabel3_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
+    Private Sub LinkLabel4_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
         System.Diagnostics.Process.Start("https://github.com/example-dev/Auxpecker")
     End Sub
 End Class

@@ -213,7 +213,7 @@ Errhand:
 
     End Sub
 
-    Private Sub AboutBoxForm1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Try
             Dim frm As New AboutBox1
             frm.ShowDialog()
