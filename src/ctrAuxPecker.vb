@@ -18,8 +18,7 @@ Public Class ctrAuxPecker
 
     End Sub
     Public Shared Function BarID() As Guid
-        Dim barGuid As New Guid("{F65955F3-9E61-4837-97EA-DD58B39C0433}")
-        Return barGuid
+        Return New Guid("{F65955F3-9E61-4837-97EA-DD58B39C0433}")
     End Function
 
     'Forms event================================================================================================================
@@ -108,11 +107,10 @@ Public Class ctrAuxPecker
 
     Private Sub ImportSelectedPart()
         Try
-            Dim cmd As String = String.Empty
             Dim fam As String = TextBox3.Text
             Dim rvt As String = TextBox1.Text
             Dim fn As String = SharedState.LibraryRoot() & "\" & fam
-            cmd = fn & rvt
+            Dim cmd As String = fn & rvt
             RhUtil.RhinoApp.RunScript("_-Import """ & cmd & """" & " _Enter")
             ' Items and images are cleared together so that list indices keep matching ImageColl1
             ' positions after the rebuild.
